@@ -125,6 +125,20 @@ Public Class AddressChoserPopup
         CloseParent()
     End Sub
 
+    Private Sub TvwAddressesAfterSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+        ' Only address nodes carry an AddressNode; a folder leaves no pending choice.
+        Dim node = TryCast(e.Node.Tag, AddressNode)
+        _tempAddress = If(node Is Nothing, New GroupAddress(0), node.Address)
+    End Sub
+
+    Private Sub TvwAddressesNodeDblClicked(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs)
+        Dim node = TryCast(e.Node.Tag, AddressNode)
+        If node IsNot Nothing Then
+            _tempAddress = node.Address
+            BtnOkClicked(sender, e)
+        End If
+    End Sub
+
     Private Sub BtnAnnullaClicked(ByVal sender As Object, ByVal e As System.EventArgs)
         CloseParent()
     End Sub

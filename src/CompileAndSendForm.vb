@@ -124,6 +124,7 @@ Public Class CompileAndSendForm
 
         _listenThread = New Thread(AddressOf ReceivingWorkerThread)
         _listenThread.Start()
+        _timer1.Start()
 
     End Sub
 

@@ -553,7 +553,7 @@ Public NotInheritable Class ConfiguratorConverter
     End Function
 
     Private Function WriteAddressUsedTwice(commandKey As String, ga As GroupAddress) As String
-        For Each command In _commands
+        For Each command As KeyValuePair(Of String, Dictionary(Of GroupAddress, List(Of Integer))) In _commands
             'il comando esistente è quello che sto cercando.
             If command.Key = commandKey Then
                 Continue For
@@ -577,7 +577,7 @@ Public NotInheritable Class ConfiguratorConverter
     Private Function WriteReleAddressUsedForDifferentCommand(ga As GroupAddress) As String
 
         Dim oldWriteCommands As String() = {"WritePanelRele", "WritePanelOC1", "WritePanelOC2", "WriteOutput"}
-        For Each command In _commands
+        For Each command As KeyValuePair(Of String, Dictionary(Of GroupAddress, List(Of Integer))) In _commands
             'il comando esistente è tra quelli ereditati dal vecchio software che potevano essere associati a comandi uguali.
             If oldWriteCommands.Contains(command.Key) Then
                 Continue For

@@ -46,8 +46,8 @@ Public Class MonitoredObjectEditor
 	Public Overridable Sub UpdateMonitoredObject()
 		For Each pair As KeyValuePair(Of String, GroupAddress()) In Me.CurrentObj.Addresses
 			Dim arr As GroupAddress() = _gboCmds(pair.Key).GetAddresses()
-			' Overwrites four entries of the object's existing array instead of replacing it.
-			Array.ConstrainedCopy(arr, 0, Me.CurrentObj.Addresses(pair.Key), 0, 4)
+			' Overwrites the five entries of the object's existing array instead of replacing it.
+			Array.ConstrainedCopy(arr, 0, Me.CurrentObj.Addresses(pair.Key), 0, 5)
 		Next
 		For Each pair As KeyValuePair(Of String, AddressPoller) In Me.CurrentObj.StatusAddresses
 			Me.CurrentObj.StatusAddresses(pair.Key).Address = GroupAddress.Parse(_gboSts(pair.Key).Text)

@@ -187,7 +187,6 @@ Partial Class Shell
         dockPaneStripToolWindowGradient1.InactiveTabGradient = tabGradient3
         dockPaneStripSkin1.ToolWindowGradient = dockPaneStripToolWindowGradient1
         dockPanelSkin1.DockPaneStripSkin = dockPaneStripSkin1
-        Me.DockPanel1.Skin = dockPanelSkin1
         '
         'MenuStrip1
         '

@@ -63,6 +63,7 @@ Public Class Shell
 
     ' init workspace and show start page
     Private Sub InitWorkspace()
+        Me.DockPanel1.Theme = New Docking.PlainTheme()
         Me.DockPanel1.BringToFront()
         _projectExplorer1 = New ProjectExplorer
         _projectExplorer1.Show(DockPanel1)

@@ -1,0 +1,88 @@
+Imports System.Net
+Imports System.Threading
+
+Public Class CompileAndSendTests
+
+    <Fact>
+    Public Sub CompileShowsCompiledAndTheImageOrTheConfigurationError()
+        Dim shell = ShellWith(SoldabexSettings.Model.Lares16IP)
+        Dim status As String = Nothing
+        Dim imageOffered = False
+        Answering(Sub() shell.ToolStripMenuItem1.PerformClick(),
+                  Sub(dialog)
+                      status = Find(Of TextBox)(dialog, "lblStatus").Text
+                      imageOffered = Find(Of Button)(dialog, "btnEeprom").Enabled
+                      dialog.Close()
+                  End Sub)
+        Assert.Equal(String.Format(My.Resources.CompiledSucc, vbCrLf), status)
+        Assert.True(imageOffered)
+
+        shell.CurrentConf.Pin = "12a"
+        Dim sendEnabled = True
+        Answering(Sub() shell.ToolStripMenuItem1.PerformClick(),
+                  Sub(dialog)
+                      status = Find(Of TextBox)(dialog, "lblStatus").Text
+                      sendEnabled = Find(Of Button)(dialog, "btnSend").Enabled
+                      dialog.Close()
+                  End Sub)
+        Assert.StartsWith(String.Format(My.Resources.CompiledError, vbCrLf, ""), status)
+        Assert.False(sendEnabled)
+        Discard(shell)
+    End Sub
+
+    <Fact>
+    Public Sub CompileRefusesEmptyValuesBadPinsAndAddressesUsedTwice()
+        Dim conf As New SoldabexSettings With {.PanelModel = SoldabexSettings.Model.Lares16IP, .Pin = "123456"}
+        Dim image = New ConfiguratorConverter(conf).GetConfigBytes()
+        Assert.Equal(New Byte() {1, 2, 3, 4, 5, 6}, image.Skip(&H106C4).Take(6).ToArray())
+
+        conf.Pin = "1234567"
+        Assert.Throws(Of SoldabexConfigException)(Sub() Call New ConfiguratorConverter(conf).GetConfigBytes())
+        conf.Pin = ""
+        conf.IpAddress = ""
+        Assert.Throws(Of SoldabexConfigException)(Sub() Call New ConfiguratorConverter(conf).GetConfigBytes())
+        conf.IpAddress = "10.0.0.1"
+
+        conf.Zones(1).Addresses("WriteZoneInclude")(0) = New GroupAddress("1/0/1")
+        conf.Zones(2).Addresses("WriteZoneInclude")(0) = New GroupAddress("1/0/1")
+        image = New ConfiguratorConverter(conf).GetConfigBytes()
+        Assert.Equal(&H6F + &H80, CInt(image(2 * 2049)))
+        conf.Aree(1).Addresses("WriteAreaInsert")(0) = New GroupAddress("1/0/1")
+        Assert.Throws(Of SoldabexConfigException)(Sub() Call New ConfiguratorConverter(conf).GetConfigBytes())
+        conf.Aree(1).Addresses("WriteAreaInsert")(0) = New GroupAddress(0)
+        conf.Zones(3).StatusAddresses("ReadZoneAlarm").Address = New GroupAddress("1/0/1")
+        Assert.Throws(Of SoldabexConfigException)(Sub() Call New ConfiguratorConverter(conf).GetConfigBytes())
+    End Sub
+
+    <Fact>
+    Public Sub SendProgramsTheCardOrReportsABadAddressOrATimeout()
+        Dim conf As New SoldabexSettings With {.PanelModel = SoldabexSettings.Model.Lares16IP, .IpAddress = "127.0.0.2"}
+        conf.Zones(1).Addresses("WriteZoneInclude")(0) = New GroupAddress("1/0/1")
+        Dim expected = New ConfiguratorConverter(conf).GetConfigBytes().Take(Global.Card.ImageSize).ToArray()
+
+        Dim received As Byte() = Nothing
+        Dim cardThread As New Thread(Sub() received = Global.Card.Receive(IPAddress.Parse("127.0.0.2")))
+        cardThread.Start()
+        Thread.Sleep(300)
+        Dim form As New CompileAndSendForm(conf)
+        form.Show()
+        Find(Of Button)(form, "btnSend").PerformClick()
+        Dim instruction = Find(Of Label)(form, "lblIstruct")
+        Assert.True(WaitFor(Function() instruction.Text = My.Resources.ProgCompleted, 30))
+        cardThread.Join()
+        Assert.Equal(expected, received)
+        form.Close()
+
+        form = New CompileAndSendForm(conf)
+        form.Show()
+        Find(Of TextBox)(form, "tboIpCard").Text = "1.2.3.x"
+        Assert.Equal({"Wrong card Ip address."}, Messages(AddressOf Find(Of Button)(form, "btnSend").PerformClick))
+
+        Find(Of TextBox)(form, "tboIpCard").Text = "127.0.0.3"
+        Find(Of Button)(form, "btnSend").PerformClick()
+        instruction = Find(Of Label)(form, "lblIstruct")
+        Assert.True(WaitFor(Function() instruction.Text = "Timeout", 10))
+        Assert.Equal(Color.Red, instruction.ForeColor)
+        form.Close()
+    End Sub
+End Class
