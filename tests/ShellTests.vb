@@ -42,6 +42,30 @@ Public Class ShellTests
         Discard(shell)
     End Sub
 
+    Private Shared Function Raise(ByVal box As TextBox, ByVal handler As String, ByVal e As EventArgs) As EventArgs
+        box.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {e})
+        Return e
+    End Function
+
+    <Fact>
+    Public Sub AddressBoxesTakeDigitsAndSlashesInOrderAndRefuseInvalidAddresses()
+        Dim row As New FiveAddressEditor()
+        Assert.True(CType(Raise(row.tboAddr1, "OnKeyPress", New KeyPressEventArgs("a"c)), KeyPressEventArgs).Handled)
+        Assert.False(CType(Raise(row.tboAddr1, "OnKeyPress", New KeyPressEventArgs("/"c)), KeyPressEventArgs).Handled)
+        Assert.True(CType(Raise(row.tboAddr2, "OnKeyPress", New KeyPressEventArgs("1"c)), KeyPressEventArgs).Handled)
+
+        For Each valid In {"", "1/2/3", "31/7/255", "31/2047", "65535"}
+            row.tboAddr1.Text = valid
+            Assert.False(CType(Raise(row.tboAddr1, "OnValidating", New ComponentModel.CancelEventArgs()), ComponentModel.CancelEventArgs).Cancel, valid)
+            Assert.Equal("", row.ErrorProvider1.GetError(row))
+        Next
+        For Each invalid In {"abc", "32/0/0", "1/8/0", "1/0/256", "1/2048", "65536", "1/2/3/4"}
+            row.tboAddr1.Text = invalid
+            Assert.True(CType(Raise(row.tboAddr1, "OnValidating", New ComponentModel.CancelEventArgs()), ComponentModel.CancelEventArgs).Cancel, invalid)
+            Assert.Equal(My.Resources.InvalidGA, row.ErrorProvider1.GetError(row))
+        Next
+    End Sub
+
     <Fact>
     Public Sub EditorRowKeepsAllFiveAddressesThroughSaveAndCompile()
         Dim shell = ShellWith(SoldabexSettings.Model.Lares16IP)
