@@ -3,30 +3,30 @@ Imports System.Threading
 
 Public Class CompileAndSendTests
 
+    ''' <summary>
+    ''' Tools > compile and send: the dialog's status and whether EEPROM and Send are enabled.
+    ''' </summary>
+    Private Shared Function Compile(ByVal shell As Shell) As Tuple(Of String, Boolean, Boolean)
+        Dim shown As Tuple(Of String, Boolean, Boolean) = Nothing
+        Answering(Sub() shell.ToolStripMenuItem1.PerformClick(),
+                  Sub(dialog)
+                      shown = Tuple.Create(Find(Of TextBox)(dialog, "lblStatus").Text, Find(Of Button)(dialog, "btnEeprom").Enabled, Find(Of Button)(dialog, "btnSend").Enabled)
+                      dialog.Close()
+                  End Sub)
+        Return shown
+    End Function
+
     <Fact>
     Public Sub CompileShowsCompiledAndTheImageOrTheConfigurationError()
         Dim shell = ShellWith(SoldabexSettings.Model.Lares16IP)
-        Dim status As String = Nothing
-        Dim imageOffered = False
-        Answering(Sub() shell.ToolStripMenuItem1.PerformClick(),
-                  Sub(dialog)
-                      status = Find(Of TextBox)(dialog, "lblStatus").Text
-                      imageOffered = Find(Of Button)(dialog, "btnEeprom").Enabled
-                      dialog.Close()
-                  End Sub)
-        Assert.Equal(String.Format(My.Resources.CompiledSucc, vbCrLf), status)
-        Assert.True(imageOffered)
+        Dim shown = Compile(shell)
+        Assert.Equal(String.Format(My.Resources.CompiledSucc, vbCrLf), shown.Item1)
+        Assert.True(shown.Item2)
 
         shell.CurrentConf.Pin = "12a"
-        Dim sendEnabled = True
-        Answering(Sub() shell.ToolStripMenuItem1.PerformClick(),
-                  Sub(dialog)
-                      status = Find(Of TextBox)(dialog, "lblStatus").Text
-                      sendEnabled = Find(Of Button)(dialog, "btnSend").Enabled
-                      dialog.Close()
-                  End Sub)
-        Assert.StartsWith(String.Format(My.Resources.CompiledError, vbCrLf, ""), status)
-        Assert.False(sendEnabled)
+        shown = Compile(shell)
+        Assert.StartsWith(String.Format(My.Resources.CompiledError, vbCrLf, ""), shown.Item1)
+        Assert.False(shown.Item3)
         Discard(shell)
     End Sub
 
