@@ -31,6 +31,21 @@ Public Class CompileAndSendTests
     End Sub
 
     <Fact>
+    Public Sub EepromShowsTheCompiledImageRowByRow()
+        Dim form As New CompileAndSendForm(New SoldabexSettings With {.PanelModel = SoldabexSettings.Model.Lares16IP, .IpAddress = "10.1.2.3"})
+        form.Show()
+        Dim rows As String() = Nothing
+        Answering(AddressOf Find(Of Button)(form, "btnEeprom").PerformClick,
+                  Sub(eeprom)
+                      rows = Find(Of ListBox)(eeprom).Single().Items.Cast(Of String)().ToArray()
+                      eeprom.Close()
+                  End Sub)
+        Assert.Equal(8192, rows.Length)
+        Assert.Matches("^000106C0  (.. ){11}0A 01 02 03 ", rows(&H106C))
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub CompileRefusesEmptyValuesBadPinsAndAddressesUsedTwice()
         Dim conf As New SoldabexSettings With {.PanelModel = SoldabexSettings.Model.Lares16IP, .Pin = "123456"}
         Dim image = New ConfiguratorConverter(conf).GetConfigBytes()
