@@ -1,12 +1,9 @@
 Imports System.Globalization
-Imports System.IO
 
 Public Class OptionsTests
 
     <Fact>
     Public Sub OptionsListTheLanguagesBesideTheProgramAndKeepTheChoices()
-        Dim cultureFolder = Path.Combine(My.Application.Info.DirectoryPath, "it")
-        Directory.CreateDirectory(cultureFolder)
         Dim dialog As New OptionDialog()
         Try
             dialog.Show()
@@ -19,9 +16,12 @@ Public Class OptionsTests
 
             dialog.chkReload.Checked = Not dialog.chkReload.Checked
             Assert.Equal(dialog.chkReload.Checked, My.Settings.ReloadLastPrj)
+
+            Dim shell = ShellWith(SoldabexSettings.Model.Lares16IP)
+            Assert.Equal("Terminali", shell.DockPanel1.Contents.OfType(Of ProjectExplorer)().Single().TreeView1.Nodes.Find("Terminali", True).Single().Text)
+            Discard(shell)
         Finally
             dialog.Close()
-            Directory.Delete(cultureFolder)
             My.Settings.Reload()
             My.Settings.CurrentCultureName = "en-US"
             My.Settings.ReloadLastPrj = False
