@@ -83,7 +83,9 @@ Public Class CompileAndSendTests
         form.Show()
         Find(Of Button)(form, "btnSend").PerformClick()
         Dim instruction = Find(Of Label)(form, "lblIstruct")
-        Assert.True(WaitFor(Function() instruction.Text = My.Resources.ProgCompleted, 30))
+        ' The OK button is enabled last; closing before that asks whether to stop programming.
+        Dim okButton = Find(Of Button)(form, "btnOk")
+        Assert.True(WaitFor(Function() instruction.Text = My.Resources.ProgCompleted AndAlso okButton.Enabled, 30))
         cardThread.Join()
         Assert.Equal(expected, received)
         form.Close()
@@ -96,7 +98,7 @@ Public Class CompileAndSendTests
         Find(Of TextBox)(form, "tboIpCard").Text = "127.0.0.3"
         Find(Of Button)(form, "btnSend").PerformClick()
         instruction = Find(Of Label)(form, "lblIstruct")
-        Assert.True(WaitFor(Function() instruction.Text = "Timeout", 10))
+        Assert.True(WaitFor(Function() instruction.Text = "Timeout" AndAlso instruction.ForeColor = Color.Red, 10))
         Assert.Equal(Color.Red, instruction.ForeColor)
         form.Close()
     End Sub
