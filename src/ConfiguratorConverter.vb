@@ -96,11 +96,14 @@ Public NotInheritable Class ConfiguratorConverter
 
     ''' <summary>
     ''' The polling regions are fixed. Zones and outputs get 400 bytes each (200 entries of 2
-    ''' bytes), areas 30 bytes each (15 entries), and panel statuses 2 bytes each. Only the buffer
-    ''' and these pointers are reset here.
+    ''' bytes), areas 30 bytes each (15 entries), and panel statuses 2 bytes each. The buffer, the
+    ''' address lists of every command and these pointers are reset here.
     ''' </summary>
     Private Sub ClearTempValues()
         Array.Clear(_buffer, 0, _buffer.Length)
+        For Each cmdDict In _commands.Values
+            cmdDict.Clear()
+        Next
         _pollingPointer("ReadZoneAlarm") = 0
         _pollingPointer("ReadZoneTamper") = 400
         _pollingPointer("ReadZoneMask") = 800

@@ -60,8 +60,10 @@ Public Class CompileAndSendTests
 
         conf.Zones(1).Addresses("WriteZoneInclude")(0) = New GroupAddress("1/0/1")
         conf.Zones(2).Addresses("WriteZoneInclude")(0) = New GroupAddress("1/0/1")
-        image = New ConfiguratorConverter(conf).GetConfigBytes()
+        Dim converter As New ConfiguratorConverter(conf)
+        image = converter.GetConfigBytes().ToArray()
         Assert.Equal(&H6F + &H80, CInt(image(2 * 2049)))
+        Assert.Equal(image, converter.GetConfigBytes())
         conf.Aree(1).Addresses("WriteAreaInsert")(0) = New GroupAddress("1/0/1")
         Assert.Throws(Of SoldabexConfigException)(Sub() Call New ConfiguratorConverter(conf).GetConfigBytes())
         conf.Aree(1).Addresses("WriteAreaInsert")(0) = New GroupAddress(0)
