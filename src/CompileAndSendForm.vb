@@ -19,6 +19,7 @@ Public Class CompileAndSendForm
     Private _receiver As UdpClient
     Private _listenThread As Thread
     Private _state As SendingState = SendingState.Idle
+    Private _cardAddress As IPAddress
 
     Private Const UdpPort As Integer = 8100
 
@@ -75,10 +76,10 @@ Public Class CompileAndSendForm
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
 
         ' A disabled OK button means blocks are still being sent, so closing asks for
-        ' confirmation.
+        ' confirmation; answering No keeps the form open.
         If Me.btnOk.Enabled = False Then
             If MessageBox.Show(My.Resources.ConfirmCancelProgramming, My.Resources.ConfirmCaption, MessageBoxButtons.YesNo, _
-                   MessageBoxIcon.Question) = Windows.Forms.DialogResult.OK Then
+                   MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
             End If
         End If
@@ -111,7 +112,7 @@ Public Class CompileAndSendForm
             KryptonMessageBox.Show("Wrong card Ip address.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
-
+        _cardAddress = cardAddress
 
         Me.lblProgress.Visible = True
         Me.ProgressBar1.Visible = True
@@ -133,88 +134,91 @@ Public Class CompileAndSendForm
         Dim buf As Byte()
         Dim sender As IPEndPoint
 
-        _state = SendingState.Idle
+        ' A failed exchange starts again from the handshake on a new socket; the loop ends when the
+        ' thread is aborted, by the end of the transfer, the timeout or the form closing.
+        Do
+            _state = SendingState.Idle
 
-        Try
-            Dim initRequest As Byte() = New Byte(2) {&HFF, &HFE, &HF2}
-            sender = New IPEndPoint(IPAddress.Parse(tboIpCard.Text), UdpPort)
+            Try
+                Dim initRequest As Byte() = New Byte(2) {&HFF, &HFE, &HF2}
+                sender = New IPEndPoint(_cardAddress, UdpPort)
 
-            ' send intialization sequence
-            _receiver.Send(initRequest, 3, sender)
+                ' send intialization sequence
+                _receiver.Send(initRequest, 3, sender)
 
-            While True
+                While True
 
-                ' Receive blocks and overwrites sender with the endpoint that sent the packet, so
-                ' every reply goes back to that endpoint.
-                buf = _receiver.Receive(sender)
+                    ' Receive blocks and overwrites sender with the endpoint that sent the packet, so
+                    ' every reply goes back to that endpoint.
+                    buf = _receiver.Receive(sender)
 
-                ' Idle waits for the F0 F1 F2 handshake; echoing it moves to Sending. Packets that
-                ' match no sequence are ignored in every state.
-                If _state = SendingState.Idle Then ' idle state
+                    ' Idle waits for the F0 F1 F2 handshake; echoing it moves to Sending. Packets that
+                    ' match no sequence are ignored in every state.
+                    If _state = SendingState.Idle Then ' idle state
 
-                    If IsIdleSequence(buf) Then
-                        ' reply with the same sequence
-                        _receiver.Send(buf, 3, sender)
-                        ' and move to sending state
-                        _state = SendingState.Sending
-                    End If
-
-                ElseIf _state = SendingState.Sending Then ' sending state
-
-                    If IsSendSequence(buf) Then
-
-                        ' Only whole blocks are sent, and _buffer must hold at least BufferSize
-                        ' bytes or BlockCopy throws. Once the index reaches BufferSize, the next
-                        ' request moves to Completed.
-                        If (_bufferIndex + 256) <= BufferSize Then ' there are data to be sent
-                            Dim data As Byte() = New Byte(256 - 1) {}
-                            System.Buffer.BlockCopy(_buffer, _bufferIndex, data, 0, 256)
-                            _receiver.Send(data, 256, sender)
-
-                            ' The OK button stays disabled from the first block on; OnClosing
-                            ' treats a disabled OK button as a transfer in progress.
-                            If (_bufferIndex = 0) Then ' fist set of datas
-                                ' change form state
-                                SetControlText(lblStatus, My.Resources.ProgInProgress)
-                                SetControlText(lblIstruct, My.Resources.ProgInProgress)
-                                SetControlEnable(btnOk, False)
-                            End If
-
-                            ' update progress
-                            Dim progress As Integer = CInt((100 * _bufferIndex / BufferSize))
-                            SetControlText(lblProgress, String.Format("{0} %", progress))
-                            SetProgressValue(progress)
-
-                            _bufferIndex += 256
-                        Else
-                            ' there aren't datas to be sent
-                            _state = SendingState.Completed
+                        If IsIdleSequence(buf) Then
+                            ' reply with the same sequence
+                            _receiver.Send(buf, 3, sender)
+                            ' and move to sending state
+                            _state = SendingState.Sending
                         End If
-                    End If
 
-                    ' Checked even when no block was sent for this packet, so a stop sequence ends
-                    ' the transfer at any point.
-                    If IsStopSequence(buf) Then ' last message received
-                        _state = SendingState.Completed
+                    ElseIf _state = SendingState.Sending Then ' sending state
+
+                        If IsSendSequence(buf) Then
+
+                            ' Only whole blocks are sent, and _buffer must hold at least BufferSize
+                            ' bytes or BlockCopy throws. Once the index reaches BufferSize, the next
+                            ' request moves to Completed.
+                            If (_bufferIndex + 256) <= BufferSize Then ' there are data to be sent
+                                Dim data As Byte() = New Byte(256 - 1) {}
+                                System.Buffer.BlockCopy(_buffer, _bufferIndex, data, 0, 256)
+                                _receiver.Send(data, 256, sender)
+
+                                ' The OK button stays disabled from the first block on; OnClosing
+                                ' treats a disabled OK button as a transfer in progress.
+                                If (_bufferIndex = 0) Then ' fist set of datas
+                                    ' change form state
+                                    SetControlText(lblStatus, My.Resources.ProgInProgress)
+                                    SetControlText(lblIstruct, My.Resources.ProgInProgress)
+                                    SetControlEnable(btnOk, False)
+                                End If
+
+                                ' update progress
+                                Dim progress As Integer = CInt((100 * _bufferIndex / BufferSize))
+                                SetControlText(lblProgress, String.Format("{0} %", progress))
+                                SetProgressValue(progress)
+
+                                _bufferIndex += 256
+                            Else
+                                ' there aren't datas to be sent
+                                _state = SendingState.Completed
+                            End If
+                        End If
+
+                        ' Checked even when no block was sent for this packet, so a stop sequence ends
+                        ' the transfer at any point.
+                        If IsStopSequence(buf) Then ' last message received
+                            _state = SendingState.Completed
+                            NotifyEndAndClose(My.Resources.ProgCompleted, Color.Black)
+                        End If
+
+                    ElseIf _state = SendingState.Completed Then ' completed state
+                        ' After the last block, the next packet of any kind ends the transfer.
                         NotifyEndAndClose(My.Resources.ProgCompleted, Color.Black)
                     End If
 
-                ElseIf _state = SendingState.Completed Then ' completed state
-                    ' After the last block, the next packet of any kind ends the transfer.
-                    NotifyEndAndClose(My.Resources.ProgCompleted, Color.Black)
-                End If
+                End While
+            Catch ex As ThreadAbortException
+                ' Abort is the normal way the loop ends; closing the socket frees port 8100 for the
+                ' next transfer.
+                _receiver.Close()
+            Catch ex As Exception
+                _receiver.Close()
 
-            End While
-        Catch ex As ThreadAbortException
-            ' Abort is the normal way the loop ends; closing the socket frees port 8100 for the
-            ' next transfer.
-            _receiver.Close()
-        Catch ex As Exception
-            _receiver.Close()
-
-            _receiver = New UdpClient(UdpPort, AddressFamily.InterNetwork)
-            ReceivingWorkerThread()
-        End Try
+                _receiver = New UdpClient(UdpPort, AddressFamily.InterNetwork)
+            End Try
+        Loop
 
     End Sub
 

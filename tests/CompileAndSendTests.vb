@@ -87,6 +87,9 @@ Public Class CompileAndSendTests
         Dim instruction = Find(Of Label)(form, "lblIstruct")
         ' The OK button is enabled last; closing before that asks whether to stop programming.
         Dim okButton = Find(Of Button)(form, "btnOk")
+        Assert.True(WaitFor(Function() Not okButton.Enabled, 10))
+        Answering(AddressOf form.Close, Sub(box) Find(Of Button)(box).Single(Function(b) b.Text = "No").PerformClick())
+        Assert.True(form.Visible)
         Assert.True(WaitFor(Function() instruction.Text = My.Resources.ProgCompleted AndAlso okButton.Enabled, 30))
         cardThread.Join()
         Assert.Equal(expected, received)
@@ -103,5 +106,39 @@ Public Class CompileAndSendTests
         Assert.True(WaitFor(Function() instruction.Text = "Timeout" AndAlso instruction.ForeColor = Color.Red, 10))
         Assert.Equal(Color.Red, instruction.ForeColor)
         form.Close()
+
+        ' Each block fails to copy from a short image, so the exchange starts again until the timeout.
+        form = New CompileAndSendForm(conf)
+        form.Show()
+        form.Buffer = New Byte(9) {}
+        Dim handshakes As New Thread(Sub() AnswerHandshakes(IPAddress.Parse("127.0.0.2"), 6000))
+        handshakes.Start()
+        Thread.Sleep(300)
+        Find(Of Button)(form, "btnSend").PerformClick()
+        instruction = Find(Of Label)(form, "lblIstruct")
+        Assert.True(WaitFor(Function() instruction.Text = "Timeout", 10))
+        form.Close()
+        handshakes.Join()
+    End Sub
+
+    ''' <summary>
+    ''' Plays a card that answers every handshake and asks for a block, for the given time.
+    ''' </summary>
+    Private Shared Sub AnswerHandshakes(ByVal address As IPAddress, ByVal milliseconds As Integer)
+        Using udp As New UdpClient()
+            udp.Client.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
+            udp.Client.Bind(New IPEndPoint(address, 8100))
+            udp.Client.ReceiveTimeout = 500
+            Dim program As New IPEndPoint(IPAddress.Any, 0)
+            Dim until = Date.Now.AddMilliseconds(milliseconds)
+            While Date.Now < until
+                Try
+                    Dim packet = udp.Receive(program)
+                    If packet.Length = 3 AndAlso packet(0) = &HFF Then udp.Send(New Byte() {&HF0, &HF1, &HF2}, 3, program)
+                    If packet.Length = 3 AndAlso packet(0) = &HF0 Then udp.Send(New Byte() {&HFF, 0, 0}, 3, program)
+                Catch ex As SocketException
+                End Try
+            End While
+        End Using
     End Sub
 End Class
