@@ -252,6 +252,11 @@ Public Class Shell
         Dim stPage = Me.DockPanel1.Contents.OfType(Of ProjectExplorer)()
         If Not stPage.Any Then
             Dim doc As New ProjectExplorer()
+            ' The new explorer takes the closed one's place: it raises the selections and shows the
+            ' current project.
+            _projectExplorer1 = doc
+            AddHandler doc.ItemSelected, AddressOf OnProjectItemSelected
+            doc.BuildTree(Me.CurrentConf)
             doc.Show(Me.DockPanel1)
         Else
             stPage.First.Show(Me.DockPanel1)

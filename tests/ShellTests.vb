@@ -143,6 +143,11 @@ Public Class ShellTests
         shell.CloseAllMenuItem.PerformClick()
         Pump()
         Assert.Empty(shell.DockPanel1.Documents)
+
+        shell.DockPanel1.Contents.OfType(Of ProjectExplorer)().Single().Close()
+        shell.ProjectExplorerToolStripMenuItem.PerformClick()
+        shell.Lares48IPToolStripMenuItem1.PerformClick()
+        Assert.IsType(Of ZoneEditor)(OpenItem(shell, "Zone", 40))
         Discard(shell)
     End Sub
 
