@@ -59,6 +59,13 @@ Public Class SoldabexImporter
             If oDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim filename = oDlg.FileName
                 tboFile.Text = filename
+                ' A new browse replaces the lists, and the select-all boxes tick the new items below.
+                lboZones.Items.Clear()
+                lboOuts.Items.Clear()
+                lboAree.Items.Clear()
+                chkSelectAllAree.Checked = False
+                chkSelectAllZone.Checked = False
+                chkSelectAllOuts.Checked = False
 
                 Dim endAt As Integer
                 Dim maxArees As Integer
@@ -90,8 +97,8 @@ Public Class SoldabexImporter
 
                 ' Each frame is a 2-byte big-endian length L, then L-2 bytes starting with the
                 ' command, then a 2-byte big-endian CRC. For example, L = 16 spans 18 bytes, and
-                ' the next frame starts 18 bytes on. The loop ends on a finish frame, on a CRC
-                ' mismatch, or on an exception from reading past the end of the file.
+                ' the next frame starts 18 bytes on. The loop ends on a finish frame, or on an
+                ' exception from reading past the end of the file; a CRC mismatch ends the browse.
                 While True
                     'len & crc
                     s_len = (CInt(fileData(idx)) << 8) + fileData(idx + 1)
@@ -112,7 +119,7 @@ Public Class SoldabexImporter
                     ustamp = crcObj.ComputeChecksum(fileData, idx, s_len)
                     If ustamp <> BitConverter.ToUInt16(CrcBuff, 0) Then
                         KryptonMessageBox.Show(My.Resources.WrongFileFormat, My.Resources.ErrorText, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
-                        Exit While
+                        Exit Sub
                     End If
 
                     If cmd = CMD_START_PROGR Then
@@ -142,7 +149,9 @@ Public Class SoldabexImporter
                             ' Only whole-structure records (SubIndexId 255) with a known StructId,
                             ' an index below the table's repeat count and a repeat of 1 are
                             ' decoded. len then moves on by the structure length from
-                            ' CfgStructure, so the file layout must match that table.
+                            ' CfgStructure, times the repeat count, so the file layout must match
+                            ' that table. The table gives no length for a single field or an
+                            ' unknown structure, so such a record ends the frame's records.
                             If newHeader.SubIndexId = 255 _
                                     AndAlso newHeader.StructId < MAX_NUM_STRUCT_ID Then
 
@@ -278,8 +287,12 @@ Public Class SoldabexImporter
                                     End If
 
                                     len += CfgStructure.Item(newHeader.StructId).s_len
+                                Else
+                                    len += newHeader.Ripetiz * CfgStructure.Item(newHeader.StructId).s_len
                                 End If
 
+                            Else
+                                Exit While
                             End If
 
                         End While

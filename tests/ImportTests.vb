@@ -92,6 +92,8 @@ Public Class ImportTests
                                            Text.Encoding.ASCII.GetBytes("Front door").CopyTo(d, 16)
                                        End Sub)
         Dim area = Record(&H25, 1, 42, Sub(d) Text.Encoding.ASCII.GetBytes("Garage").CopyTo(d, 0))
+        ' Two zones in one record are not listed, and the zone after them is.
+        Dim repeated = New Byte() {0, &H23, 0, 2, 255, 2}.Concat(New Byte(2 * 58 - 1) {})
         Dim network(818) As Byte
         network(3) = 33
         network(6) = 255
@@ -100,7 +102,7 @@ Public Class ImportTests
         ip.CopyTo(network, 765)
         BitConverter.GetBytes(CUShort(1024)).CopyTo(network, 813)
         BitConverter.GetBytes(CUShort(1025)).CopyTo(network, 817)
-        Return Frame(3, {}).Concat(Frame(1, New Byte() {0, 0}.Concat(zone).Concat(area).ToArray())).
+        Return Frame(3, {}).Concat(Frame(1, New Byte() {0, 0}.Concat(repeated).Concat(zone).Concat(area).ToArray())).
             Concat(Frame(1, network)).Concat(Frame(6, {})).ToArray()
     End Function
 
@@ -112,6 +114,8 @@ Public Class ImportTests
         Dim importer As New SoldabexImporter With {.Conf = conf}
         importer.Show()
         Assert.Equal({My.Resources.ImportCompletedMsg}, Messages(AddressOf importer.btnBrowse.PerformClick, ksi))
+        Assert.Equal({My.Resources.ImportCompletedMsg}, Messages(AddressOf importer.btnBrowse.PerformClick, ksi))
+        Assert.Equal(1, importer.lboZones.Items.Count)
         Assert.Equal(1, importer.lboZones.CheckedItems.Count)
         Assert.Equal(1, importer.lboAree.CheckedItems.Count)
         importer.btnOk.PerformClick()
