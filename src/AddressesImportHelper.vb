@@ -164,7 +164,8 @@ Public Class AddressesImportHelper
                 currMainGroup2.Description = insertParts(0)
                 rootNode.MainGroups.Add(currMainGroup2)
             End If
-            _middleFinder = insertParts(1)
+            ' The only middle group of a two-level main group bears the main group's name.
+            _middleFinder = insertParts(0)
             Dim lstmiddleGroup As New List(Of MiddleGroup)()
             lstmiddleGroup.AddRange(currMainGroup2.MiddleGroups)
             Dim currMiddleGroup2 = lstmiddleGroup.Find(AddressOf FindMiddle)
