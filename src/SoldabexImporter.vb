@@ -68,20 +68,20 @@ Public Class SoldabexImporter
                 chkSelectAllOuts.Checked = False
 
                 Dim endAt As Integer
-                Dim maxArees As Integer
-                Dim numZones As Integer
+                Dim maxZones As Integer
+                Dim maxAree As Integer
 
-                ' maxArees (16/48/128) caps zone and output numbers, and numZones (8/12/20) caps
+                ' maxZones (16/48/128) caps zone and output numbers, and maxAree (8/12/20) caps
                 ' area numbers. Any other model leaves both at 0, so nothing is listed.
                 If Conf.PanelModel = SoldabexSettings.Model.Lares16IP Then
-                    maxArees = 16
-                    numZones = 8
+                    maxZones = 16
+                    maxAree = 8
                 ElseIf Conf.PanelModel = SoldabexSettings.Model.Lares48IP Then
-                    maxArees = 48
-                    numZones = 12
+                    maxZones = 48
+                    maxAree = 12
                 ElseIf Conf.PanelModel = SoldabexSettings.Model.Lares128IP Then
-                    maxArees = 128
-                    numZones = 20
+                    maxZones = 128
+                    maxAree = 20
                 End If
 
                 Dim fileData() As System.Byte = My.Computer.FileSystem.ReadAllBytes(filename)
@@ -89,7 +89,7 @@ Public Class SoldabexImporter
 
 
                 Dim idx As Integer = 0
-                Dim ustamp As UShort
+                Dim checksum As UShort
                 Dim s_len As Integer
                 Dim _data() As Byte
                 Dim cmd As Integer
@@ -116,8 +116,8 @@ Public Class SoldabexImporter
 
                     ' The checksum runs over the raw file bytes from the length field on (L
                     ' bytes), not over _data.
-                    ustamp = crcObj.ComputeChecksum(fileData, idx, s_len)
-                    If ustamp <> BitConverter.ToUInt16(CrcBuff, 0) Then
+                    checksum = crcObj.ComputeChecksum(fileData, idx, s_len)
+                    If checksum <> BitConverter.ToUInt16(CrcBuff, 0) Then
                         KryptonMessageBox.Show(My.Resources.WrongFileFormat, My.Resources.ErrorText, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                         Exit Sub
                     End If
@@ -125,30 +125,30 @@ Public Class SoldabexImporter
                     If cmd = CMD_START_PROGR Then
                     ElseIf cmd = CMD_WRITE Then
                         'options data
-                        Dim len As Int32 = 4
+                        Dim offset As Int32 = 4
 
                         ' Record headers start at offset 4, after the command and two option
                         ' bytes.
                         endAt = s_len - 6
                         'record data 
-                        While endAt > len
+                        While endAt > offset
 
                             ' The header is StructId and IndexId (2 bytes each, big-endian), then
                             ' SubIndexId and Ripetiz (1 byte each). IndexId is 0-based; the
                             ' numbers shown are IndexId + 1.
                             Dim newHeader = New CfgHeader
-                            newHeader.StructId = (CInt(_data(len)) << 8) + _data(len + 1)
-                            len = len + 2
-                            newHeader.IndexId = (CInt(_data(len)) << 8) + _data(len + 1)
-                            len = len + 2
-                            newHeader.SubIndexId = _data(len)
-                            len += 1
-                            newHeader.Ripetiz = _data(len)
-                            len += 1
+                            newHeader.StructId = (CInt(_data(offset)) << 8) + _data(offset + 1)
+                            offset = offset + 2
+                            newHeader.IndexId = (CInt(_data(offset)) << 8) + _data(offset + 1)
+                            offset = offset + 2
+                            newHeader.SubIndexId = _data(offset)
+                            offset += 1
+                            newHeader.Ripetiz = _data(offset)
+                            offset += 1
 
                             ' Only whole-structure records (SubIndexId 255) with a known StructId,
                             ' an index below the table's repeat count and a repeat of 1 are
-                            ' decoded. len then moves on by the structure length from
+                            ' decoded. offset then moves on by the structure length from
                             ' CfgStructure, times the repeat count, so the file layout must match
                             ' that table. The table gives no length for a single field or an
                             ' unknown structure, so such a record ends the frame's records.
@@ -162,22 +162,22 @@ Public Class SoldabexImporter
 
                                         Dim zone As ZoneData
                                         Dim zoneNum As Integer = 1 + newHeader.IndexId
-                                        Dim areeZoneBuff = New Byte((32 - 1)) {}
+                                        Dim zoneNameBuff = New Byte((32 - 1)) {}
 
-                                        Dim stato As Byte = (_data(len))
+                                        Dim stato As Byte = _data(offset)
                                         ' A state byte of 255 marks an unused zone, which is not
                                         ' listed.
                                         If stato <> 255 Then
                                             Dim zoneName As String
 
-                                            Buffer.BlockCopy(_data, len + 16, areeZoneBuff, 0, 32)
+                                            Buffer.BlockCopy(_data, offset + 16, zoneNameBuff, 0, 32)
                                             ' An all-zero name falls back to a numbered default.
                                             ' Otherwise the name is decoded as Windows-1252, with
                                             ' NUL padding trimmed from both ends.
-                                            If Array.TrueForAll(areeZoneBuff, Function(x) x = 0) Then
+                                            If Array.TrueForAll(zoneNameBuff, Function(x) x = 0) Then
                                                 zoneName = String.Format("Zona {0}", zoneNum)
                                             Else
-                                                zoneName = System.Text.Encoding.GetEncoding(1252).GetString(areeZoneBuff).Trim(vbNullChar)
+                                                zoneName = System.Text.Encoding.GetEncoding(1252).GetString(zoneNameBuff).Trim(vbNullChar)
                                             End If
 
                                             zone = New ZoneData
@@ -189,7 +189,7 @@ Public Class SoldabexImporter
                                             ' machine order. Bit j set means area j+1, so mask 5
                                             ' gives areas 1 and 3.
                                             Dim areeMaskBuff = New Integer(0) {}
-                                            Buffer.BlockCopy(_data, len + 12, areeMaskBuff, 0, 4)
+                                            Buffer.BlockCopy(_data, offset + 12, areeMaskBuff, 0, 4)
                                             Dim bitArr = New System.Collections.BitArray(areeMaskBuff)
                                             For j As Integer = 0 To 31
                                                 If bitArr(j) Then
@@ -197,46 +197,46 @@ Public Class SoldabexImporter
                                                 End If
                                             Next
 
-                                            If zoneNum <= maxArees Then
+                                            If zoneNum <= maxZones Then
                                                 lboZones.Items.Add(zone)
                                             End If
                                         End If
 
                                     ElseIf newHeader.StructId = _S_USCITA_LARES Then
 
-                                        Dim zone As ZoneData
-                                        Dim zoneNum As Integer = 1 + newHeader.IndexId
-                                        Dim areeZoneBuff = New Byte((32 - 1)) {}
+                                        Dim output As ZoneData
+                                        Dim outputNum As Integer = 1 + newHeader.IndexId
+                                        Dim outputNameBuff = New Byte((32 - 1)) {}
 
-                                        Buffer.BlockCopy(_data, len + 10, areeZoneBuff, 0, 32)
-                                        Dim zoneName As String
-                                        If Array.TrueForAll(areeZoneBuff, Function(x) x = 0) Then
-                                            zoneName = String.Format("Uscita {0}", zoneNum)
+                                        Buffer.BlockCopy(_data, offset + 10, outputNameBuff, 0, 32)
+                                        Dim outputName As String
+                                        If Array.TrueForAll(outputNameBuff, Function(x) x = 0) Then
+                                            outputName = String.Format("Uscita {0}", outputNum)
                                         Else
-                                            zoneName = System.Text.Encoding.GetEncoding(1252).GetString(areeZoneBuff).Trim(vbNullChar)
+                                            outputName = System.Text.Encoding.GetEncoding(1252).GetString(outputNameBuff).Trim(vbNullChar)
                                         End If
 
                                         ' Only outputs with bit 0 set in this byte are listed.
-                                        Dim enabled = (_data(len + 10 + 32 + 1) And 1) = 1
+                                        Dim enabled = (_data(offset + 10 + 32 + 1) And 1) = 1
 
                                         If enabled Then
 
-                                            zone = New ZoneData
-                                            zone.Desc = zoneName
-                                            zone.ZoneNum = zoneNum
-                                            zone.Aree = New List(Of Integer)
+                                            output = New ZoneData
+                                            output.Desc = outputName
+                                            output.ZoneNum = outputNum
+                                            output.Aree = New List(Of Integer)
 
                                             Dim areeMaskBuff = New Integer(0) {}
-                                            Buffer.BlockCopy(_data, len + 12, areeMaskBuff, 0, 4)
+                                            Buffer.BlockCopy(_data, offset + 12, areeMaskBuff, 0, 4)
                                             Dim bitArr = New System.Collections.BitArray(areeMaskBuff)
                                             For j As Integer = 0 To 31
                                                 If bitArr(j) Then
-                                                    zone.Aree.Add(j + 1)
+                                                    output.Aree.Add(j + 1)
                                                 End If
                                             Next
 
-                                            If zoneNum <= maxArees Then
-                                                lboOuts.Items.Add(zone)
+                                            If outputNum <= maxZones Then
+                                                lboOuts.Items.Add(output)
                                             End If
                                         End If
 
@@ -245,27 +245,27 @@ Public Class SoldabexImporter
 
                                         Dim area As AreaData
                                         Dim areaNum As Integer = 1 + newHeader.IndexId
-                                        Dim zonenameBuff = New Byte((32 - 1)) {}
+                                        Dim areaNameBuff = New Byte((32 - 1)) {}
 
-                                        Buffer.BlockCopy(_data, len, zonenameBuff, 0, 32)
-                                        Dim zoneName As String
-                                        If Array.TrueForAll(zonenameBuff, Function(x) x = 0) Then
-                                            zoneName = String.Format("Partizione {0}", areaNum)
+                                        Buffer.BlockCopy(_data, offset, areaNameBuff, 0, 32)
+                                        Dim areaName As String
+                                        If Array.TrueForAll(areaNameBuff, Function(x) x = 0) Then
+                                            areaName = String.Format("Partizione {0}", areaNum)
                                         Else
-                                            zoneName = System.Text.Encoding.GetEncoding(1252).GetString(zonenameBuff).Trim(vbNullChar)
+                                            areaName = System.Text.Encoding.GetEncoding(1252).GetString(areaNameBuff).Trim(vbNullChar)
                                         End If
 
                                         area = New AreaData
-                                        area.Desc = zoneName
+                                        area.Desc = areaName
                                         area.Num = areaNum
 
-                                        If areaNum <= numZones Then
+                                        If areaNum <= maxAree Then
                                             lboAree.Items.Add(area)
                                         End If
 
                                     ElseIf newHeader.StructId = _S_DATI_CLIENTE Then
-                                        Dim model = System.Text.Encoding.GetEncoding(1252).GetString(_data, len, 6).Trim
-                                        Dim desc As String = System.Text.Encoding.GetEncoding(1252).GetString(_data, len + 6, 32).Trim(vbNullChar)
+                                        Dim model = System.Text.Encoding.GetEncoding(1252).GetString(_data, offset, 6).Trim
+                                        Dim desc As String = System.Text.Encoding.GetEncoding(1252).GetString(_data, offset + 6, 32).Trim(vbNullChar)
                                         ' This value is kept for OK, where it becomes Conf.Name.
                                         ' Without a customer record it keeps its earlier value, or
                                         ' Nothing if it was never set.
@@ -273,7 +273,7 @@ Public Class SoldabexImporter
                                         Console.WriteLine(String.Format("Impianto: {0}; Desc: {1}", model, desc))
                                     ElseIf newHeader.StructId = 33 Then
                                         ' These offsets are fixed positions within _data, not
-                                        ' relative to len. The ports are read in machine
+                                        ' relative to offset. The ports are read in machine
                                         ' (little-endian) order, unlike the big-endian headers.
                                         Dim ipAddr(3) As Byte
                                         Buffer.BlockCopy(_data, 767, ipAddr, 0, 4)
@@ -286,9 +286,9 @@ Public Class SoldabexImporter
                                         Me.Conf.Router2OutPort = BitConverter.ToUInt16(_data, 819)
                                     End If
 
-                                    len += CfgStructure.Item(newHeader.StructId).s_len
+                                    offset += CfgStructure.Item(newHeader.StructId).s_len
                                 Else
-                                    len += newHeader.Ripetiz * CfgStructure.Item(newHeader.StructId).s_len
+                                    offset += newHeader.Ripetiz * CfgStructure.Item(newHeader.StructId).s_len
                                 End If
 
                             Else
@@ -379,9 +379,9 @@ Public Class SoldabexImporter
             End If
         Next
 
-        For Each zone In outs
-            If Conf.Uscite.ContainsKey(zone.ZoneNum) Then
-                Conf.Uscite(zone.ZoneNum).Name = zone.Desc
+        For Each output In outs
+            If Conf.Uscite.ContainsKey(output.ZoneNum) Then
+                Conf.Uscite(output.ZoneNum).Name = output.Desc
             End If
         Next
 
