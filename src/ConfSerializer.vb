@@ -17,13 +17,12 @@ Public Class ConfSerializer
         doc.AppendChild(RootNode)
 
         Dim InfoNode As XmlElement = doc.CreateElement("CardConfiguration")
-        SetNodeAttribute("PhAddress", card.PhAddress.ToString, InfoNode)
+        SetNodeAttribute("PhAddress", card.PhAddress, InfoNode)
         SetNodeAttribute("IpAddress", card.IpAddress, InfoNode)
         SetNodeAttribute("SubnetMask", card.SubnetMask, InfoNode)
         SetNodeAttribute("DefaultGateway", card.DefaultGateway, InfoNode)
         SetNodeAttribute("Dns", card.Dns, InfoNode)
-        Dim baa = card.PanelModel
-        SetNodeAttribute("PanelModel", baa.ToString, InfoNode)
+        SetNodeAttribute("PanelModel", card.PanelModel.ToString, InfoNode)
         SetNodeAttribute("PanelIpAddress", card.LaresIpAddress, InfoNode)
         ' Stored with SimpleEncrypt; Deserialize reverses it with SimpleDecrypt, so both must
         ' change together.
@@ -102,9 +101,9 @@ Public Class ConfSerializer
         node.AppendChild(StatusNode)
     End Sub
 
-    Private Shared Function IntArrayAsString(ElemINT As IList(Of Integer)) As String
-        If ElemINT IsNot Nothing Then
-            Return String.Join(",", ElemINT.Select(Function(x) CStr(x)).ToArray())
+    Private Shared Function IntArrayAsString(values As IList(Of Integer)) As String
+        If values IsNot Nothing Then
+            Return String.Join(",", values.Select(Function(x) CStr(x)).ToArray())
         End If
         Return String.Empty
     End Function
@@ -138,29 +137,29 @@ Public Class ConfSerializer
 
         'Aree
         Dim AreeNode As XmlNode = RootNode.SelectSingleNode("Aree")
-        Dim aRee As XmlNodeList = AreeNode.SelectNodes("Area")
-        For Each node As XmlNode In aRee
-            Dim sseP As Partition = New Partition
-            DeserializeKnxMonitoredObject(node, sseP)
-            retValue.Aree(sseP.Index) = sseP
+        Dim areaNodes As XmlNodeList = AreeNode.SelectNodes("Area")
+        For Each node As XmlNode In areaNodes
+            Dim area As Partition = New Partition
+            DeserializeKnxMonitoredObject(node, area)
+            retValue.Aree(area.Index) = area
         Next
         'Zone
         Dim ZoneNode As XmlNode = RootNode.SelectSingleNode("Zone")
-        Dim LstZone As XmlNodeList = ZoneNode.SelectNodes("Zona")
-        For Each node As XmlNode In LstZone
-            Dim SseZo As Zone = New Zone
-            DeserializeKnxMonitoredObject(node, SseZo)
+        Dim zoneNodes As XmlNodeList = ZoneNode.SelectNodes("Zona")
+        For Each node As XmlNode In zoneNodes
+            Dim zone As Zone = New Zone
+            DeserializeKnxMonitoredObject(node, zone)
             ' A missing or empty Aree attribute gives an empty list.
-            SseZo.Aree = StringAsIntArray(GetAttributeValue(node, "Aree"))
-            retValue.Zones(SseZo.Index) = SseZo
+            zone.Aree = StringAsIntArray(GetAttributeValue(node, "Aree"))
+            retValue.Zones(zone.Index) = zone
         Next
         'Uscite
         Dim UsciteNode As XmlNode = RootNode.SelectSingleNode("Uscite")
-        Dim usci As XmlNodeList = UsciteNode.SelectNodes("Uscita")
-        For Each node As XmlNode In usci
-            Dim sseUs As Output = New Output
-            DeserializeKnxMonitoredObject(node, sseUs)
-            retValue.Uscite(sseUs.Index) = sseUs
+        Dim outputNodes As XmlNodeList = UsciteNode.SelectNodes("Uscita")
+        For Each node As XmlNode In outputNodes
+            Dim output As Output = New Output
+            DeserializeKnxMonitoredObject(node, output)
+            retValue.Uscite(output.Index) = output
         Next
         'Esf File
         Dim EsfFileNode As XmlNode = RootNode.SelectSingleNode("ImportedAddresses")
