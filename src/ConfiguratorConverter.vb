@@ -34,46 +34,46 @@ Public NotInheritable Class ConfiguratorConverter
     ''' This holds the codes for both read and write commands, and its keys decide which commands
     ''' get an entry in _commands.
     ''' </summary>
-    Private _writeCommandValues As Dictionary(Of String, Byte) = New Dictionary(Of String, Byte)
+    Private _commandCodes As Dictionary(Of String, Byte) = New Dictionary(Of String, Byte)
     Private _pollingPointer As Dictionary(Of String, Integer) = New Dictionary(Of String, Integer)
 
     Public Sub New(card As SoldabexSettings)
         _card = card
-        _writeCommandValues("ReadZoneAlarm") = &H1
-        _writeCommandValues("ReadZoneTamper") = &H2
-        _writeCommandValues("ReadZoneMask") = &H3
-        _writeCommandValues("ReadZoneMissing") = &H4
-        _writeCommandValues("ReadZoneBypass") = &H5
-        _writeCommandValues("ReadZoneMemAlarm") = &H6
-        _writeCommandValues("ReadZoneMemTamper") = &H7
-        _writeCommandValues("ReadZoneMemMask") = &H8
-        _writeCommandValues("ReadOutput") = &HE
-        _writeCommandValues("ReadAreaArmed") = &H15
-        _writeCommandValues("ReadAreaImmediate") = &H16
-        _writeCommandValues("ReadAreaReady") = &H17
-        _writeCommandValues("ReadAreaAlarm") = &H18
-        _writeCommandValues("ReadAreaTamper") = &H19
-        _writeCommandValues("ReadAreaPrealarm") = &H1A
-        _writeCommandValues("ReadLowBattery") = &H1F
-        _writeCommandValues("ReadBatteryFault") = &H20
-        _writeCommandValues("ReadACMissing") = &H21
-        _writeCommandValues("ReadGsmMissing") = &H22
-        _writeCommandValues("ReadPstnMissing") = &H23
-        _writeCommandValues("ReadEthMissing") = &H24
-        _writeCommandValues("ReadBusFault") = &H25
-        _writeCommandValues("ReadBusFuse") = &H26
-        _writeCommandValues("ReadPFuse") = &H27
-        _writeCommandValues("ReadP1Fuse") = &H28
-        _writeCommandValues("ReadHornBattery") = &H29
+        _commandCodes("ReadZoneAlarm") = &H1
+        _commandCodes("ReadZoneTamper") = &H2
+        _commandCodes("ReadZoneMask") = &H3
+        _commandCodes("ReadZoneMissing") = &H4
+        _commandCodes("ReadZoneBypass") = &H5
+        _commandCodes("ReadZoneMemAlarm") = &H6
+        _commandCodes("ReadZoneMemTamper") = &H7
+        _commandCodes("ReadZoneMemMask") = &H8
+        _commandCodes("ReadOutput") = &HE
+        _commandCodes("ReadAreaArmed") = &H15
+        _commandCodes("ReadAreaImmediate") = &H16
+        _commandCodes("ReadAreaReady") = &H17
+        _commandCodes("ReadAreaAlarm") = &H18
+        _commandCodes("ReadAreaTamper") = &H19
+        _commandCodes("ReadAreaPrealarm") = &H1A
+        _commandCodes("ReadLowBattery") = &H1F
+        _commandCodes("ReadBatteryFault") = &H20
+        _commandCodes("ReadACMissing") = &H21
+        _commandCodes("ReadGsmMissing") = &H22
+        _commandCodes("ReadPstnMissing") = &H23
+        _commandCodes("ReadEthMissing") = &H24
+        _commandCodes("ReadBusFault") = &H25
+        _commandCodes("ReadBusFuse") = &H26
+        _commandCodes("ReadPFuse") = &H27
+        _commandCodes("ReadP1Fuse") = &H28
+        _commandCodes("ReadHornBattery") = &H29
 
-        _writeCommandValues("WriteZoneInclude") = &H6F
-        _writeCommandValues("WriteOutput") = &H7C
-        _writeCommandValues("WriteAreaInsert") = &H65
-        _writeCommandValues("WriteAreaImmediate") = &H66
-        _writeCommandValues("WriteAreaUninsert") = &H67
+        _commandCodes("WriteZoneInclude") = &H6F
+        _commandCodes("WriteOutput") = &H7C
+        _commandCodes("WriteAreaInsert") = &H65
+        _commandCodes("WriteAreaImmediate") = &H66
+        _commandCodes("WriteAreaUninsert") = &H67
 
 
-        For Each key In _writeCommandValues.Keys
+        For Each key In _commandCodes.Keys
             _commands(key) = New Dictionary(Of GroupAddress, List(Of Integer))
         Next
         ClearTempValues()
@@ -264,10 +264,10 @@ Public NotInheritable Class ConfiguratorConverter
             Next
         Next
         For Each area In _card.Aree.Values
-            For Each aree In area.Addresses
-                Dim command As String = aree.Key
+            For Each areaCommand In area.Addresses
+                Dim command As String = areaCommand.Key
                 For i As Integer = 0 To 4
-                    Dim ga As GroupAddress = aree.Value(i)
+                    Dim ga As GroupAddress = areaCommand.Value(i)
                     If ga.indirizzo <> 0 Then
                         Dim str As String = WriteAddressUsedTwice(command, ga)
                         If Not String.IsNullOrEmpty(str) Then
@@ -295,7 +295,7 @@ Public NotInheritable Class ConfiguratorConverter
                     ' index of the one device it drives. Only addresses used by a single device
                     ' are written here; the shared ones stay in the dictionary for the scene pass
                     ' below.
-                    _buffer(2 * keyVal.Key.indirizzo) = _writeCommandValues(cmdDict.Key)
+                    _buffer(2 * keyVal.Key.indirizzo) = _commandCodes(cmdDict.Key)
                     _buffer(2 * keyVal.Key.indirizzo + 1) = keyVal.Value(0)
                     keyToDelete.Add(keyVal.Key)
                 End If
@@ -321,7 +321,7 @@ Public NotInheritable Class ConfiguratorConverter
                 ' Adding GroupCmdFlag sets the high bit to mark the second byte as a scene offset
                 ' instead of a device index. Every write code in the table is below &H80, so the
                 ' sum never carries out of the byte.
-                _buffer(2 * keyVal.Key.indirizzo) = _writeCommandValues(cmdDict.Key) + GroupCmdFlag
+                _buffer(2 * keyVal.Key.indirizzo) = _commandCodes(cmdDict.Key) + GroupCmdFlag
                 _buffer(2 * keyVal.Key.indirizzo + 1) = sceneCount
                 ' A scene is a count byte followed by the device indices. For example, an address
                 ' shared by zones 3 and 5 at sceneCount 0 gives bytes 02 03 05 at SceneOffset, and
@@ -350,14 +350,13 @@ Public NotInheritable Class ConfiguratorConverter
                 If Not String.IsNullOrEmpty(str) Then
                     Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato sia come comando di scrittura ({1}) che come comando di lettura ({2} per la centrale)", readAddress, str, commandName))
                 End If
-                str = String.Empty
                 str = AddressUsedInDifferentReadCommand(commandName, readAddress)
                 If Not String.IsNullOrEmpty(str) Then
                     Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato come stato per {1} sulla centrale e {2}.", readAddress, commandName, str))
                 End If
 
                 '2 byte per comando => moltiplica address per 2
-                _buffer(2 * readAddress.indirizzo) = _writeCommandValues(commandName)
+                _buffer(2 * readAddress.indirizzo) = _commandCodes(commandName)
                 ' Panel statuses have no device, so the index byte is 0 and each one has a single
                 ' polling entry.
                 _buffer(2 * readAddress.indirizzo + 1) = 0
@@ -377,14 +376,13 @@ Public NotInheritable Class ConfiguratorConverter
                     If Not String.IsNullOrEmpty(str) Then
                         Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato sia come comando di scrittura ({1}) che come comando di lettura ({2} per la zona {3})", readAddress, str, commandName, zone))
                     End If
-                    str = String.Empty
                     str = AddressUsedInDifferentReadCommand(commandName, readAddress)
                     If Not String.IsNullOrEmpty(str) Then
                         Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato come stato ({1}) per {2} e {3}.", readAddress, commandName, str, zone))
                     End If
 
                     '2 byte per comando => moltiplica address per 2
-                    _buffer(2 * readAddress.indirizzo) = _writeCommandValues(commandName)
+                    _buffer(2 * readAddress.indirizzo) = _commandCodes(commandName)
                     _buffer(2 * readAddress.indirizzo + 1) = zone.Index
                     ' The polling entry sits at PollingOffset + region start + 2*(Index-1), stored
                     ' MSB first. For example, ReadZoneTamper for zone 3 at address &H0A05 writes
@@ -403,14 +401,13 @@ Public NotInheritable Class ConfiguratorConverter
                 If Not String.IsNullOrEmpty(str) Then
                     Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato sia come comando di scrittura ({1}) che come comando di lettura ({2} per l'uscita {3})", readAddress, str, commandName, output))
                 End If
-                str = String.Empty
                 str = AddressUsedInDifferentReadCommand(commandName, readAddress)
                 If Not String.IsNullOrEmpty(str) Then
                     Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato come stato ({1}) per {2} e {3}.", readAddress, commandName, str, output))
                 End If
 
                 '2 byte per comando => moltiplica address per 2
-                _buffer(2 * readAddress.indirizzo) = _writeCommandValues(commandName)
+                _buffer(2 * readAddress.indirizzo) = _commandCodes(commandName)
                 _buffer(2 * readAddress.indirizzo + 1) = output.Index
                 _buffer(PollingOffset + _pollingPointer(commandName) + 2 * (output.Index - &H1)) = Msb(readAddress)
                 _buffer(PollingOffset + _pollingPointer(commandName) + 2 * (output.Index - &H1) + 1) = Lsb(readAddress)
@@ -426,14 +423,13 @@ Public NotInheritable Class ConfiguratorConverter
                     If Not String.IsNullOrEmpty(str) Then
                         Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato sia come comando di scrittura ({1}) che come comando di lettura ({2} per la zona {3})", readAddress, str, commandName, area))
                     End If
-                    str = String.Empty
                     str = AddressUsedInDifferentReadCommand(commandName, readAddress)
                     If Not String.IsNullOrEmpty(str) Then
                         Throw New SoldabexConfigException(String.Format("Errore nell'assegnazione degli indirizzi. L'indirizzo {0} è utilizzato come stato ({1}) per {2} e {3}.", readAddress, commandName, str, area))
                     End If
 
                     '2 byte per comando => moltiplica address per 2
-                    _buffer(2 * readAddress.indirizzo) = _writeCommandValues(commandName)
+                    _buffer(2 * readAddress.indirizzo) = _commandCodes(commandName)
                     ' Areas store a zero-based index in the address table, while zones and outputs
                     ' store Index unchanged.
                     _buffer(2 * readAddress.indirizzo + 1) = area.Index - 1
