@@ -53,7 +53,7 @@ Public Class AddressChoserPopup
 
         ' A value above zero means an earlier popup confirmed an address; zero means no choice has
         ' been remembered yet.
-        Dim alreadyEdited = CType(_lastEdited, Integer) > 0
+        Dim alreadyEdited = _lastEdited.indirizzo > 0
 
         MyBase.OnLoad(e)
 
@@ -118,7 +118,7 @@ Public Class AddressChoserPopup
     Private Sub BtnOkClicked(ByVal sender As Object, ByVal e As System.EventArgs)
         ' If no address was picked, Edited and _lastEdited keep their old values, but the popup
         ' still closes.
-        If CType(_tempAddress, Integer) > 0 Then
+        If _tempAddress.indirizzo > 0 Then
             Edited = _tempAddress
             _lastEdited = _tempAddress
         End If

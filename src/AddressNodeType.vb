@@ -29,8 +29,7 @@ Public Class AddressNode
     ''' </summary>
     Public Overridable Property Address() As GroupAddress
         Get
-            Dim a As New GroupAddress(_address)
-            Return a
+            Return New GroupAddress(_address)
         End Get
         Set(ByVal value As GroupAddress)
             _address = value.indirizzo

@@ -43,7 +43,7 @@ Public Class CompileAndSendForm
             Return _buffer
         End Get
         Set(ByVal value As Byte())
-            _buffer = (value)
+            _buffer = value
         End Set
     End Property
 
@@ -279,7 +279,7 @@ Public Class CompileAndSendForm
     End Sub
 
 
-    Private Sub KryptonButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEeprom.Click
+    Private Sub btnEeprom_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEeprom.Click
         Dim eepromDialog = New EepromForm(Buffer)
         eepromDialog.ShowDialog()
     End Sub

@@ -23,8 +23,7 @@ Public Structure GroupAddress
             middle = test \ 256
             test = test Mod 256
             sub1 = test
-            Dim str As String = main & "/" & middle & "/" & sub1
-            Return str
+            Return main & "/" & middle & "/" & sub1
         End Get
     End Property
 
@@ -36,8 +35,7 @@ Public Structure GroupAddress
             Dim main, sub1 As Int32
             main = indirizzo \ 2048
             sub1 = indirizzo Mod 2048
-            Dim str As String = main & "/" & sub1
-            Return str
+            Return main & "/" & sub1
         End Get
     End Property
 

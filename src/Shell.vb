@@ -109,7 +109,6 @@ Public Class Shell
     Private _fileName As String
 
     Private Sub OnProjectItemSelected(sender As Object, e As ProjectItemSelectedEventArgs)
-        Dim x = e.Item.GetType
         If Not _editors.ContainsKey(e.Editor) Then
             _editors(e.Editor) = New Dictionary(Of String, MonitoredObjectEditor)
         End If
@@ -249,8 +248,8 @@ Public Class Shell
 #End Region
 
     Private Sub ProjectExplorerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProjectExplorerToolStripMenuItem.Click
-        Dim stPage = Me.DockPanel1.Contents.OfType(Of ProjectExplorer)()
-        If Not stPage.Any Then
+        Dim explorers = Me.DockPanel1.Contents.OfType(Of ProjectExplorer)()
+        If Not explorers.Any Then
             Dim doc As New ProjectExplorer()
             ' The new explorer takes the closed one's place: it raises the selections and shows the
             ' current project.
@@ -259,7 +258,7 @@ Public Class Shell
             doc.BuildTree(Me.CurrentConf)
             doc.Show(Me.DockPanel1)
         Else
-            stPage.First.Show(Me.DockPanel1)
+            explorers.First.Show(Me.DockPanel1)
         End If
     End Sub
 
@@ -290,8 +289,7 @@ Public Class Shell
                     Return
                 End If
 
-                Dim file = My.Computer.FileSystem.ReadAllText(filePath)
-                Me.CurrentConf.EsfFile = file
+                Me.CurrentConf.EsfFile = fileContent
                 KryptonMessageBox.Show(My.Resources.Resources.ImportCompletedMsg, My.Resources.Resources.ImportCompletedText, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
