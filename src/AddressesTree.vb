@@ -63,9 +63,9 @@ Public Class AddressesTree
             If main.Main = mainGroup Then
                 For Each middle As MiddleGroup In main.MiddleGroups
                     If middle.Middle = middleGroup Then
-                        For Each addre As AddressNode In middle.Addresses
-                            If addre.Address.indirizzo = address Then
-                                If (addre.Monitored) Then Return addre
+                        For Each node As AddressNode In middle.Addresses
+                            If node.Address.indirizzo = address Then
+                                If (node.Monitored) Then Return node
                                 Return Nothing
                             End If
                         Next
@@ -89,9 +89,9 @@ Public Class AddressesTree
             If main.Main = mainGroup Then
                 For Each middle As MiddleGroup In main.MiddleGroups
                     If middle.Middle = middleGroup Then
-                        For Each addre As AddressNode In middle.Addresses
-                            If addre.Address.indirizzo = address Then
-                                Return addre.Monitored
+                        For Each node As AddressNode In middle.Addresses
+                            If node.Address.indirizzo = address Then
+                                Return node.Monitored
                             End If
                         Next
                     End If

@@ -74,31 +74,31 @@ Public Class FiveAddressEditor
         Dim pop As Popup = TryCast(sender, Popup)
         If pop Is Nothing Then Exit Sub
         RemoveHandler pop.Closed, AddressOf AddressChooserPopup_Closed
-        Dim pp As AddressChoserPopup = TryCast(pop.Content, AddressChoserPopup)
+        Dim chooser As AddressChoserPopup = TryCast(pop.Content, AddressChoserPopup)
         ' A result whose indirizzo is 0 leaves the box unchanged.
-        If pp.Edited.indirizzo <> 0 Then
+        If chooser.Edited.indirizzo <> 0 Then
             ' Tag holds the owning text box, set in ShowPopup.
             Dim c As Control = CType(pop.Tag, Control)
-            c.Text = pp.Edited.ToString()
+            c.Text = chooser.Edited.ToString()
             c.Focus()
         End If
     End Sub
 
     Private Sub ShowPopup(ByVal sender As Object)
         If CurrentConfig Is Nothing OrElse CurrentConfig.ImportedAddresses Is Nothing Then Exit Sub
-        Dim cmd As New AddressChoserPopup(CurrentConfig.ImportedAddresses, CType(CType(sender, ButtonSpecAny).Owner, Control).Text)
-        Dim pop As New Popup(cmd) With {.Tag = CType(CType(sender, ButtonSpecAny).Owner, Control), .BackColor = Color.Transparent, .Resizable = True}
+        Dim chooser As New AddressChoserPopup(CurrentConfig.ImportedAddresses, CType(CType(sender, ButtonSpecAny).Owner, Control).Text)
+        Dim pop As New Popup(chooser) With {.Tag = CType(CType(sender, ButtonSpecAny).Owner, Control), .BackColor = Color.Transparent, .Resizable = True}
         AddHandler pop.Closed, AddressOf AddressChooserPopup_Closed
         pop.Show(CType(CType(sender, ButtonSpecAny).Owner, Control))
     End Sub
 
     Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tboAddr1.KeyPress, tboAddr2.KeyPress, tboAddr3.KeyPress, tboAddr4.KeyPress, tboAddr5.KeyPress
         Dim tbo As Control = CType(sender, Control)
-        Dim ks As Integer = CInt(tbo.Tag)
+        Dim index As Integer = CInt(tbo.Tag)
         ' Tag is the box's zero-based index, so "tboAddr" & Tag names the box before this one. For
         ' example, tboAddr3 (Tag "2") checks tboAddr2. Typing is refused while the previous box is
         ' empty, including Backspace. tboAddr1 (Tag "0") is never blocked.
-        If ks > 0 AndAlso String.IsNullOrEmpty(Controls("tboAddr" & ks.ToString).Text) Then
+        If index > 0 AndAlso String.IsNullOrEmpty(Controls("tboAddr" & index.ToString).Text) Then
             e.Handled = True
         End If
         ' This can only set Handled to True, so a key blocked above stays blocked.

@@ -13,8 +13,8 @@ Public Class OutputEditor
 		End Get
 		Set(ByVal value As SoldabexSettings)
 			MyBase.Config = value
-			For Each src As FiveAddressEditor In _gboCmds.Values
-				src.CurrentConfig = value
+			For Each editor As FiveAddressEditor In _gboCmds.Values
+				editor.CurrentConfig = value
 			Next
 		End Set
 	End Property
@@ -31,8 +31,8 @@ Public Class OutputEditor
 		If Me.Config.ImportedAddresses Is Nothing Then
 			Return
 		End If
-		Dim ctrl As AddressChoserPopup = New AddressChoserPopup(Me.Config.ImportedAddresses, DirectCast(DirectCast(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control).Text)
-		Dim addressPopup As Popup = New Popup(ctrl)
+		Dim chooser As AddressChoserPopup = New AddressChoserPopup(Me.Config.ImportedAddresses, DirectCast(DirectCast(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control).Text)
+		Dim addressPopup As Popup = New Popup(chooser)
 		' The Closed handler writes the choice into this owning text box.
 		addressPopup.Tag = DirectCast(DirectCast(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control)
 		addressPopup.BackColor = Color.Transparent

@@ -54,15 +54,15 @@ Public Class PartitionEditor
             Exit Sub
         End If
 
-        Dim ac As New AddressChoserPopup(Config.ImportedAddresses, CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control).Text)
-        Dim tb As New Popup(ac)
+        Dim chooser As New AddressChoserPopup(Config.ImportedAddresses, CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control).Text)
+        Dim pop As New Popup(chooser)
         ' The Tag carries the clicked text box, because this one Closed handler serves all six
         ' status buttons.
-        tb.Tag = CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control)
-        tb.BackColor = Color.Transparent
-        tb.Resizable = True
-        AddHandler tb.Closed, AddressOf AddressChooserPopup_Closed
-        tb.Show(CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control))
+        pop.Tag = CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control)
+        pop.BackColor = Color.Transparent
+        pop.Resizable = True
+        AddHandler pop.Closed, AddressOf AddressChooserPopup_Closed
+        pop.Show(CType(CType(sender, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Owner, Control))
     End Sub
 
     Private Sub AddressChooserPopup_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -73,12 +73,12 @@ Public Class PartitionEditor
         ' Each click builds a new popup and attaches this handler, so it is detached once that
         ' popup closes.
         RemoveHandler pop.Closed, AddressOf AddressChooserPopup_Closed
-        Dim pea As AddressChoserPopup = TryCast(pop.Content, AddressChoserPopup)
+        Dim chooser As AddressChoserPopup = TryCast(pop.Content, AddressChoserPopup)
 
         ' A zero address means nothing was picked, so the box keeps its text.
-        If pea.Edited.indirizzo <> 0 Then
+        If chooser.Edited.indirizzo <> 0 Then
             Dim Tb As Control = CType(pop.Tag, Control)
-            Tb.Text = pea.Edited.ToString()
+            Tb.Text = chooser.Edited.ToString()
             Tb.Focus()
         End If
     End Sub

@@ -92,9 +92,9 @@ Public Class ProjectExplorer
     Private Function AddMonitoredObjectNode(ByVal obj As EditorTag, ByVal parentNode As TreeNode, ByVal text As String, ByVal imageIndex As Integer) As TreeNode
         ' The node key is the object's Index. Keys are not checked for duplicates, so a key lookup
         ' returns the first match.
-        Dim job As TreeNode = parentNode.Nodes.Add(obj.target.Index.ToString, text, imageIndex, imageIndex)
-        job.Tag = obj
-        Return job
+        Dim node As TreeNode = parentNode.Nodes.Add(obj.target.Index.ToString, text, imageIndex, imageIndex)
+        node.Tag = obj
+        Return node
     End Function
 
 

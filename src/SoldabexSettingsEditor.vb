@@ -97,28 +97,28 @@ Public Class SoldabexSettingsEditor
             If Config.ImportedAddresses Is Nothing Then
                 Exit Sub
             End If
-            Dim ctrl = CType(sender, ButtonSpecAny)
-            Dim ap = New AddressChoserPopup(Config.ImportedAddresses, CType(ctrl.Owner, Control).Text)
-            Dim pu As Popup = New Popup(ap)
+            Dim button = CType(sender, ButtonSpecAny)
+            Dim chooser = New AddressChoserPopup(Config.ImportedAddresses, CType(button.Owner, Control).Text)
+            Dim pop As Popup = New Popup(chooser)
             ' Tag carries the target text box so the Closed handler knows where to write the
             ' choice.
-            pu.Tag = CType(ctrl.Owner, Control)
-            pu.BackColor = Color.Transparent
-            pu.Resizable = True
-            AddHandler pu.Closed, AddressOf AddressChooserPopup_Closed
-            pu.Show(CType(ctrl.Owner, Control))
+            pop.Tag = CType(button.Owner, Control)
+            pop.BackColor = Color.Transparent
+            pop.Resizable = True
+            AddHandler pop.Closed, AddressOf AddressChooserPopup_Closed
+            pop.Show(CType(button.Owner, Control))
         End If
     End Sub
 
     Private Sub AddressChooserPopup_Closed(sender As Object, e As System.EventArgs)
-        Dim gp As Popup = TryCast(sender, Popup)
-        If gp Is Nothing Then Exit Sub
+        Dim pop As Popup = TryCast(sender, Popup)
+        If pop Is Nothing Then Exit Sub
         ' Unhooked so the closed popup keeps no reference to this editor.
-        RemoveHandler gp.Closed, AddressOf AddressChooserPopup_Closed
-        Dim ap = TryCast(gp.Content, AddressChoserPopup)
-        If ap.Edited.indirizzo <> Nothing Then
-            Dim ctrl = CType(gp.Tag, Control)
-            ctrl.Text = ap.Edited.ToString
+        RemoveHandler pop.Closed, AddressOf AddressChooserPopup_Closed
+        Dim chooser = TryCast(pop.Content, AddressChoserPopup)
+        If chooser.Edited.indirizzo <> Nothing Then
+            Dim ctrl = CType(pop.Tag, Control)
+            ctrl.Text = chooser.Edited.ToString
             ctrl.Focus()
         End If
     End Sub

@@ -32,8 +32,8 @@ Public Class ZoneEditor
             MyBase.Config = value
 
             ' Only the command editors take the settings; status boxes are plain text boxes.
-            For Each Addr As FiveAddressEditor In Me._gboCmds.Values
-                Addr.CurrentConfig = value
+            For Each editor As FiveAddressEditor In Me._gboCmds.Values
+                editor.CurrentConfig = value
             Next
 
         End Set
